@@ -58,6 +58,7 @@ Public Class Form1Tests
         Using widget = ShowWidget()
             For Each grabbed As Control In {widget, widget.cpuusage, widget.memusage}
                 Dim start = widget.Location
+                widget.MainMenuStrip.Visible = False
                 Cursor.Position = New Point(start.X + 30, start.Y + 20)
                 Raise(grabbed, "MouseDown", Press)
                 Assert.True(widget.MainMenuStrip.Visible)
