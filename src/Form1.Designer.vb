@@ -31,7 +31,7 @@ Partial Class Form1
         Me.rawMem = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Label5 = New System.Windows.Forms.Label()
-        Me.timer30sec = New System.Windows.Forms.Timer(Me.components)
+        Me.timer5sec = New System.Windows.Forms.Timer(Me.components)
         Me.Label3 = New System.Windows.Forms.Label()
         Me.computername = New System.Windows.Forms.Label()
         Me.Label6 = New System.Windows.Forms.Label()
@@ -121,10 +121,10 @@ Partial Class Form1
         Me.Label5.TabIndex = 9
         Me.Label5.Text = "-"
         '
-        'timer30sec
+        'timer5sec
         '
-        Me.timer30sec.Enabled = True
-        Me.timer30sec.Interval = 5000
+        Me.timer5sec.Enabled = True
+        Me.timer5sec.Interval = 5000
         '
         'Label3
         '
@@ -227,7 +227,7 @@ Partial Class Form1
     Friend WithEvents rawMem As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
-    Friend WithEvents timer30sec As System.Windows.Forms.Timer
+    Friend WithEvents timer5sec As System.Windows.Forms.Timer
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents computername As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label

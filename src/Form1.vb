@@ -16,8 +16,8 @@ Public Class Form1
     ''' <summary>
     ''' Runs every 5000 ms, the interval set in the designer.
     ''' </summary>
-    Private Sub timer1_Tick(sender As Object, e As EventArgs) Handles timer30sec.Tick
-        'timer30sec is to dick bout more then the cpu count.
+    Private Sub timer5sec_Tick(sender As Object, e As EventArgs) Handles timer5sec.Tick
+        'timer5sec is to dick bout more then the cpu count.
         'As long as performance counters exist in some form or another
         'in the OS this should work down to windows 2000
 

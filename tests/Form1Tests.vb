@@ -46,7 +46,7 @@ Public Class Form1Tests
             widget.rawMem.Text = "-"
             widget.cpuusage.Value = 100
             widget.memusage.Value = 100
-            Raise(widget.timer30sec, "Tick", EventArgs.Empty)
+            Raise(widget.timer5sec, "Tick", EventArgs.Empty)
             Assert.Equal(widget.cpuusage.Value.ToString, widget.rawcpu.Text)
             Assert.Equal(widget.memusage.Value.ToString, widget.rawMem.Text)
         End Using
